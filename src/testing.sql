@@ -1,0 +1,1 @@
+CREATE TABLE stud (studentid VARCHAR(50) NOT NULL PRIMARY KEY, studentname VARCHAR(50));
