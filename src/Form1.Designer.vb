@@ -60,6 +60,7 @@ Partial Class Form1
         Me.txtId.Size = New System.Drawing.Size(168, 20)
         Me.txtId.TabIndex = 2
         Me.txtId.Text = ""
+        Me.txtId.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsStud1, "stud.studentid"))
         '
         'txtName
         '
@@ -68,6 +69,7 @@ Partial Class Form1
         Me.txtName.Size = New System.Drawing.Size(168, 20)
         Me.txtName.TabIndex = 3
         Me.txtName.Text = ""
+        Me.txtName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsStud1, "stud.studentname"))
         '
         'cmdSave
         '

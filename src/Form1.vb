@@ -20,11 +20,13 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shared by every control bound to DsStud1 through "stud".
         temp1 = BindingContext.Item(DsStud1, "stud")
+        temp1.AddNew()
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         ' Commit pending edits to the current row before a blank row is added and made current.
         temp1.EndCurrentEdit()
+        daStud.Update(DsStud1)
         temp1.AddNew()
     End Sub
 End Class

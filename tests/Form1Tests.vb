@@ -28,4 +28,36 @@ Public Class Form1Tests
         CType(f.Controls("cmdExit"), Button).PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub SaveStoresEachStudentAndBlanksTheForm()
+        Dim f As New test.Form1
+        f.Show()
+        Save(f, "S1", "Ann Lee")
+        Assert.Equal("", f.Controls("txtId").Text & f.Controls("txtName").Text)
+        Save(f, "S2", "Bob")
+        Assert.Equal("", f.Controls("txtId").Text & f.Controls("txtName").Text)
+        Assert.Equal("S1|Ann Lee" & vbLf & "S2|Bob" & vbLf, Sqlite("SELECT * FROM stud ORDER BY studentid;"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RepeatedIdIsRefusedAndTheCorrectedStudentIsSaved()
+        Dim f As New test.Form1
+        f.Show()
+        Save(f, "S1", "Ann Lee")
+        Assert.ThrowsAny(Of Exception)(Sub() Save(f, "S1", "Bob"))
+        Assert.Equal("S1Bob", f.Controls("txtId").Text & f.Controls("txtName").Text)
+        Save(f, "S2", "Bob")
+        Assert.Equal("S1|Ann Lee" & vbLf & "S2|Bob" & vbLf, Sqlite("SELECT * FROM stud ORDER BY studentid;"))
+        f.Close()
+    End Sub
+
+    ' Types a student as a user would; ValidateChildren stands for the move of focus that pushes a bound box's text.
+    Private Shared Sub Save(f As Form, id As String, name As String)
+        f.Controls("txtId").Text = id
+        f.Controls("txtName").Text = name
+        f.ValidateChildren()
+        CType(f.Controls("cmdSave"), Button).PerformClick()
+    End Sub
 End Class
