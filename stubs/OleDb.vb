@@ -7,7 +7,7 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Enum OleDbType
-        VarWChar = 202
+        VarWChar
     End Enum
 
     Public Class OleDbConnection
