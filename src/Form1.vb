@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Public Class Form1
 
-    Dim temp1 As BindingManagerBase
+    Dim bmStud As BindingManagerBase
 
     Public Sub New()
         MyBase.New()
@@ -19,14 +19,14 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shared by every control bound to DsStud1 through "stud".
-        temp1 = BindingContext.Item(DsStud1, "stud")
-        temp1.AddNew()
+        bmStud = BindingContext.Item(DsStud1, "stud")
+        bmStud.AddNew()
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         ' Commit pending edits to the current row before a blank row is added and made current.
-        temp1.EndCurrentEdit()
+        bmStud.EndCurrentEdit()
         daStud.Update(DsStud1)
-        temp1.AddNew()
+        bmStud.AddNew()
     End Sub
 End Class
